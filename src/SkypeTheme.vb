@@ -41,9 +41,8 @@ Public MustInherit Class SkypeControl
             Return String.Join(";", Palette.Select(Function(p) p.Key & "=" & ColorTranslator.ToHtml(p.Value)))
         End Get
         Set(ByVal value As String)
-            Colors = (From part In value.Split(";"c) Where part.Contains("=")
-                      Select New Bloom With {.Name = part.Split("="c)(0).Trim(),
-                                             .Value = ColorTranslator.FromHtml(part.Split("="c)(1).Trim())}).ToArray()
+            Colors = (From part In value.Split(";"c) Where part.Contains("=") Let pair = part.Split("="c)
+                      Select New Bloom With {.Name = pair(0).Trim(), .Value = ColorTranslator.FromHtml(pair(1).Trim())}).ToArray()
         End Set
     End Property
 
