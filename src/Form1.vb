@@ -72,13 +72,13 @@ Public Class Form1
         For Each str As String In ListBox1.Items
             txtToPrint += vbCrLf + str
         Next
-        ' Strips the vbCrLf placed before the first item, so at least one item must be in ListBox1
-        ' before this runs.
-        txtToPrint = txtToPrint.Substring(vbCrLf.Length)
+        ' Strips the vbCrLf placed before the first item; an empty list prints the header alone.
+        If txtToPrint.Length > 0 Then txtToPrint = txtToPrint.Substring(vbCrLf.Length)
         e.Graphics.DrawString("www.boardinfo-tool.example", font, Brushes.Black, 5, 0)
         ' The whole list is drawn as one block at y = 20, under the site header at y = 0; with
         ' HasMorePages False, text past the page bottom is not printed.
         e.Graphics.DrawString(txtToPrint, font, Brushes.Black, 5, 20)
+        font.Dispose()
 
         ' No more pages
         e.HasMorePages = False

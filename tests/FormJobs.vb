@@ -47,16 +47,18 @@ Public Class FormJobs
     End Sub
 
     <Fact> Public Sub PrintSendsTheListToTheDefaultPrinter()
-        GetDetails()
         Dim pdfs As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
         Dim before As String() = If(IO.Directory.Exists(pdfs), IO.Directory.GetFiles(pdfs), New String() {})
+        ' An empty list, as where the query finds no board, prints the header alone.
+        Raise(Form.SkypeButton2, "OnClick", EventArgs.Empty)
+        GetDetails()
         Raise(Form.SkypeButton2, "OnClick", EventArgs.Empty)
         Dim text As String = ""
         Assert.True(WaitFor(Function()
                                 If Not IO.Directory.Exists(pdfs) Then Return False
                                 For Each pdf As String In IO.Directory.GetFiles(pdfs).Except(before)
                                     Dim reader As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                                    text = reader.StandardOutput.ReadToEnd()
+                                    text &= reader.StandardOutput.ReadToEnd()
                                     reader.WaitForExit()
                                 Next
                                 Return text.Contains("Width:")
