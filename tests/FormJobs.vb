@@ -56,6 +56,7 @@ Public Class FormJobs
         Dim text As String = ""
         Assert.True(WaitFor(Function()
                                 If Not IO.Directory.Exists(pdfs) Then Return False
+                                text = ""
                                 For Each pdf As String In IO.Directory.GetFiles(pdfs).Except(before)
                                     Dim reader As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
                                     text &= reader.StandardOutput.ReadToEnd()
