@@ -8,12 +8,12 @@ Public Class Form1
     Private Sub SkypeButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SkypeButton1.Click
         GroupBox1.Visible = False
         GroupBox2.Visible = True
-        Dim driversSearcher As New ManagementObjectSearcher("root\CIMV2", _
+        Dim baseBoardSearcher As New ManagementObjectSearcher("root\CIMV2", _
         "SELECT * FROM Win32_BaseBoard")
 
         ' ListBox1 is never cleared; hiding GroupBox1, which holds SkypeButton1, keeps this from
         ' adding the rows a second time.
-        For Each baseBoard As ManagementObject In driversSearcher.Get()
+        For Each baseBoard As ManagementObject In baseBoardSearcher.Get()
 
             ' ConfigOptions is a string array and goes only to the console, never to ListBox1 or
             ' the printout.
