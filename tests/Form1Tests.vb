@@ -1,5 +1,5 @@
-' The main window's jobs, through Form1 as the program joins it.
-Public Class FormJobs
+' What the main window does, through Form1 as the program joins it.
+Public Class Form1Tests
     Implements IDisposable
 
     Private ReadOnly Form As New Form1()
